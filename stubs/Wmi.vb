@@ -5,7 +5,6 @@
 ''' </summary>
 Public Module Wmi
     Function GetObject(ByVal PathName As String) As Object
-        If Not PathName.StartsWith("winmgmts:", StringComparison.OrdinalIgnoreCase) Then Return Interaction.GetObject(PathName)
         Return New WmiService
     End Function
 End Module
