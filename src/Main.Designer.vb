@@ -56,7 +56,7 @@ Partial Class Main
         Me.tbDelayTime = New System.Windows.Forms.TextBox
         Me.trkDelayTime = New System.Windows.Forms.TrackBar
         Me.llDelayTime = New System.Windows.Forms.Label
-        Me.pD = New System.Windows.Forms.Panel
+        Me.plDev = New System.Windows.Forms.Panel
         Me.lllDev = New System.Windows.Forms.LinkLabel
         Me.llDev = New System.Windows.Forms.Label
         Me.pbDev = New System.Windows.Forms.PictureBox
@@ -75,7 +75,7 @@ Partial Class Main
         CType(Me.trkXSpace, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gbOther.SuspendLayout()
         CType(Me.trkDelayTime, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.pD.SuspendLayout()
+        Me.plDev.SuspendLayout()
         CType(Me.pbDev, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -453,15 +453,15 @@ Partial Class Main
         Me.llDelayTime.TabIndex = 0
         Me.llDelayTime.Text = "延迟时间:"
         '
-        'pD
+        'plDev
         '
-        Me.pD.Controls.Add(Me.lllDev)
-        Me.pD.Controls.Add(Me.llDev)
-        Me.pD.Controls.Add(Me.pbDev)
-        Me.pD.Location = New System.Drawing.Point(12, 415)
-        Me.pD.Name = "pD"
-        Me.pD.Size = New System.Drawing.Size(171, 50)
-        Me.pD.TabIndex = 8
+        Me.plDev.Controls.Add(Me.lllDev)
+        Me.plDev.Controls.Add(Me.llDev)
+        Me.plDev.Controls.Add(Me.pbDev)
+        Me.plDev.Location = New System.Drawing.Point(12, 415)
+        Me.plDev.Name = "plDev"
+        Me.plDev.Size = New System.Drawing.Size(171, 50)
+        Me.plDev.TabIndex = 8
         '
         'lllDev
         '
@@ -499,7 +499,7 @@ Partial Class Main
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(374, 477)
-        Me.Controls.Add(Me.pD)
+        Me.Controls.Add(Me.plDev)
         Me.Controls.Add(Me.gbSpacing)
         Me.Controls.Add(Me.plPublisher)
         Me.Controls.Add(Me.bRestoreDefaults)
@@ -537,8 +537,8 @@ Partial Class Main
         Me.gbOther.ResumeLayout(False)
         Me.gbOther.PerformLayout()
         CType(Me.trkDelayTime, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.pD.ResumeLayout(False)
-        Me.pD.PerformLayout()
+        Me.plDev.ResumeLayout(False)
+        Me.plDev.PerformLayout()
         CType(Me.pbDev, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
@@ -580,7 +580,7 @@ Partial Class Main
     Friend WithEvents tbDelayTime As System.Windows.Forms.TextBox
     Friend WithEvents trkDelayTime As System.Windows.Forms.TrackBar
     Friend WithEvents llDelayTime As System.Windows.Forms.Label
-    Friend WithEvents pD As System.Windows.Forms.Panel
+    Friend WithEvents plDev As System.Windows.Forms.Panel
     Friend WithEvents lllDev As System.Windows.Forms.LinkLabel
     Friend WithEvents llDev As System.Windows.Forms.Label
     Friend WithEvents pbDev As System.Windows.Forms.PictureBox
