@@ -280,10 +280,7 @@ Public Class Main
         trkDelayTime.Value = tbDelayTime.Text
     End Sub
     Function Key(ByVal UserKey As KeyPressEventArgs) As Short
-        Dim KeyCode As Short
-
-        KeyCode = Asc(UserKey.KeyChar)
-        Key = KeyCode
+        Key = Asc(UserKey.KeyChar)
     End Function
     Private Sub NumberOnly_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbMaxSize.KeyPress, tbMinSize.KeyPress, tbXSpace.KeyPress, tbYSpace.KeyPress, tbTopMargin.KeyPress, tbBottomMargin.KeyPress, tbLeftMargin.KeyPress, tbRightMargin.KeyPress, tbDelayTime.KeyPress
         ' Accepts only the digits 0–9 (codes 48–57) and Backspace (8). Every other key is dropped.
